@@ -112,7 +112,7 @@ Module basConstants
 #Region "Connecting to Web Service"
 
     '2017-09-25
-    Public gszZENVODOREndPointUrl As String = "https://webservice.example/ZENVODORCollHttp.svc/"
+    Public gszZENVODOREndPointUrl As String = My.Settings.ZENVODOREndPointUrl
     ''' <summary>
     ''' Starts as Nothing, so any call through it before a client is assigned raises
     ''' NullReferenceException.
