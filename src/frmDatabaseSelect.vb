@@ -169,8 +169,9 @@ Public Class frmDatabaseSelect
         gszConnectionstring = DecryptString(Strings.Left(sDatabaseDescrip, sDatabaseDescrip.Length - 4), EncryptionString)
 
         ' The check is case-insensitive and happens only once. A semicolon is added first when the
-        ' string does not already end in one. DBMSSOCN selects the TCP/IP network library.
-        If InStr(UCase(gszConnectionstring), "NETWORK LIBRARY") = 0 Then
+        ' string does not already end in one. DBMSSOCN selects the TCP/IP network library, a keyword
+        ' that only the Windows SqlClient takes.
+        If InStr(UCase(gszConnectionstring), "NETWORK LIBRARY") = 0 AndAlso Environment.OSVersion.Platform = PlatformID.Win32NT Then
             If Strings.Right(gszConnectionstring, 1) <> ";" Then
                 gszConnectionstring = gszConnectionstring & ";Network Library=DBMSSOCN;"
             Else
