@@ -172,6 +172,18 @@ Public Class dlgShowError
             End If
             If szExceptionText <> "" Then .AppendFormat("<p><B>Exception Text:  {0} </B></p>", szExceptionText)
         End With
+
+        ' Sent from the operator's address to tech support through the mail server in Preferences.
+        Try
+            Using oMessage As New System.Net.Mail.MailMessage(szEmailFrom, aryTechEMail(0), "Error Report: " & szObjectName & " " & szProcedureName, sbBody.ToString)
+                oMessage.IsBodyHtml = True
+                Using oSmtp As New System.Net.Mail.SmtpClient(szEmail)
+                    oSmtp.Send(oMessage)
+                End Using
+            End Using
+        Catch ex As Exception
+            MsgBox("Error sending EMail:  " & ex.ToString)
+        End Try
     End Sub
 #End Region
 
