@@ -14,8 +14,10 @@ Module basError
         'DESCRIPTION:
         '------------------------------------------------------------------------------------------
         'Create the Error dialog box and respond to its dismissal as needed.
+        'As with an exception, the message is the error description and the additional text (the SQL) is shown below it.
 
-        Dim fError As New dlgShowError(ObjectName, ProcedureName, ErrMessage)
+        Dim fError As New dlgShowError(ObjectName, ProcedureName, AdditionalText)
+        fError.ErrorDescription = ErrMessage
         Select Case fError.ShowDialog()
             Case Windows.Forms.DialogResult.OK
                 'take no action.

@@ -53,8 +53,16 @@ Public Module Ui
                                         If lstBefore.Contains(oForm) OrElse Not oForm.Modal Then Continue For
                                         lstBefore.Add(oForm)
                                         lstShown.Add(New ShownForm With {.TypeName = oForm.GetType().Name, .Caption = oForm.Text, .Text = FormText(oForm)})
-                                        If oAnswer IsNot Nothing Then oAnswer(oForm)
-                                        oForm.Close()
+                                        If oAnswer Is Nothing Then
+                                            oForm.Close()
+                                        Else
+                                            ' Answered after this tick, so that the timer goes on
+                                            ' to answer what the answer opens in turn.
+                                            oForm.BeginInvoke(Sub()
+                                                                  oAnswer(oForm)
+                                                                  oForm.Close()
+                                                              End Sub)
+                                        End If
                                     Next
                                 End Sub
         oTimer.Start()
