@@ -38,6 +38,7 @@ standins_start() {
     trap standins_stop EXIT
 
     pgrep -x cupsd > /dev/null || cupsd
+    wait_for_port 631
     lpstat -v PDF > /dev/null 2>&1 || lpadmin -p PDF -E -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd 2>/dev/null
     lpoptions -d PDF > /dev/null
 
