@@ -19,7 +19,7 @@ Public Class DashboardTests
                        Dim lstTiles As List(Of uctInfoBlock) = Tiles(frmDash)
                        Assert.Equal({"Body", "Paint", "Detail"}, lstTiles.Select(Function(t) t.lblHeader.Text))
                        Assert.Equal({"121", "12", "15400", "3"}, {lstTiles(0).lblHours.Text, lstTiles(0).lblUnits.Text, lstTiles(0).lblTPUT.Text, lstTiles(0).lblWDO.Text})
-                       Assert.Equal({Color.Red, Color.Green, Color.Yellow}.Select(Function(c) c.Name), lstTiles.Select(Function(t) t.lblHours.ForeColor.Name).Select(Function(n) If(n = "Chartreuse", "Green", n)))
+                       Assert.Equal({Color.Red, Color.Chartreuse, Color.Yellow}, lstTiles.Select(Function(t) t.lblHours.ForeColor))
                        Assert.Equal({Color.Chartreuse, Color.Yellow, Color.Red}, lstTiles.Select(Function(t) t.lblUnits.ForeColor))
                        ' The newest tile's fonts are copied to every tile.
                        Assert.All(lstTiles, Sub(t) Assert.Same(lstTiles.Last().HoursFont, t.HoursFont))
