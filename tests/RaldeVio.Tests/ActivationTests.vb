@@ -10,14 +10,10 @@ Public Class ActivationTests
         Ui.Run(Sub()
                    SetActivated(False)
                    Dim frmMain As New frmDatabaseSelect()
-                   Try
-                       frmMain.txtActivationKey.Text = szKey
-                       lstShown = Ui.Answering(Sub() frmMain.btnActivate.PerformClick())
-                       Assert.True(frmMain.pnlActivation.Visible)
-                       Assert.Equal(Cursors.Default, frmMain.Cursor)
-                   Finally
-                       CloseForms()
-                   End Try
+                   frmMain.txtActivationKey.Text = szKey
+                   lstShown = Ui.Answering(Sub() frmMain.btnActivate.PerformClick())
+                   Assert.True(frmMain.pnlActivation.Visible)
+                   Assert.Equal(Cursors.Default, frmMain.Cursor)
                End Sub)
         Return lstShown
     End Function
@@ -27,13 +23,9 @@ Public Class ActivationTests
         Ui.Run(Sub()
                    SetActivated(False)
                    Dim frmMain As New frmDatabaseSelect()
-                   Try
-                       Assert.Equal("Activation Required", frmMain.Text)
-                       Assert.True(frmMain.pnlActivation.Visible)
-                       Assert.False(frmMain.lValidationResult.Visible)
-                   Finally
-                       CloseForms()
-                   End Try
+                   Assert.Equal("Activation Required", frmMain.Text)
+                   Assert.True(frmMain.pnlActivation.Visible)
+                   Assert.False(frmMain.lValidationResult.Visible)
                End Sub)
     End Sub
 
@@ -74,15 +66,11 @@ Public Class ActivationTests
         Ui.Run(Sub()
                    SetActivated(False)
                    Dim frmMain As New frmDatabaseSelect()
-                   Try
-                       Dim szDownload As String = Path.Combine(szDirectory, "ZENVODORConnectionStrings.xml.gz")
-                       frmMain.ConvertFromBase64String(Convert.ToBase64String(oZipped.ToArray()), szDownload)
-                       Dim szUnzipped As String = frmMain.DecompressFile(New FileInfo(szDownload))
-                       Assert.Equal(Path.Combine(szDirectory, "ZENVODORConnectionStrings.xml"), szUnzipped)
-                       Assert.Equal(szContent, File.ReadAllText(szUnzipped))
-                   Finally
-                       CloseForms()
-                   End Try
+                   Dim szDownload As String = Path.Combine(szDirectory, "ZENVODORConnectionStrings.xml.gz")
+                   frmMain.ConvertFromBase64String(Convert.ToBase64String(oZipped.ToArray()), szDownload)
+                   Dim szUnzipped As String = frmMain.DecompressFile(New FileInfo(szDownload))
+                   Assert.Equal(Path.Combine(szDirectory, "ZENVODORConnectionStrings.xml"), szUnzipped)
+                   Assert.Equal(szContent, File.ReadAllText(szUnzipped))
                End Sub)
     End Sub
 
@@ -91,14 +79,10 @@ Public Class ActivationTests
         Ui.Run(Sub()
                    SetActivated(False)
                    Dim frmMain As New frmDatabaseSelect()
-                   Try
-                       Assert.True(CBool(CallPrivate(frmMain, "IsPathInDirectory", RaldeVioDirectory, Path.Combine(RaldeVioDirectory, "ZENVODORConnectionStrings.xml.gz"))))
-                       Assert.False(CBool(CallPrivate(frmMain, "IsPathInDirectory", RaldeVioDirectory, Path.Combine(RaldeVioDirectory, "../evil.xml.gz"))))
-                       Assert.False(CBool(CallPrivate(frmMain, "IsPathInDirectory", RaldeVioDirectory, RaldeVioDirectory & "X/file.gz")))
-                       Assert.False(CBool(CallPrivate(frmMain, "IsPathInDirectory", RaldeVioDirectory, RaldeVioDirectory)))
-                   Finally
-                       CloseForms()
-                   End Try
+                   Assert.True(CBool(CallPrivate(frmMain, "IsPathInDirectory", RaldeVioDirectory, Path.Combine(RaldeVioDirectory, "ZENVODORConnectionStrings.xml.gz"))))
+                   Assert.False(CBool(CallPrivate(frmMain, "IsPathInDirectory", RaldeVioDirectory, Path.Combine(RaldeVioDirectory, "../evil.xml.gz"))))
+                   Assert.False(CBool(CallPrivate(frmMain, "IsPathInDirectory", RaldeVioDirectory, RaldeVioDirectory & "X/file.gz")))
+                   Assert.False(CBool(CallPrivate(frmMain, "IsPathInDirectory", RaldeVioDirectory, RaldeVioDirectory)))
                End Sub)
     End Sub
 

@@ -10,15 +10,11 @@ Public Class ErrorDialogTests
     Private Function PressOnErrorDialog(ByVal szButton As String) As List(Of Ui.ShownForm)
         Dim lstShown As List(Of Ui.ShownForm) = Nothing
         Ui.Run(Sub()
-                   Try
-                       OpenDatabaseSelect()
-                       lstShown = Ui.Answering(Sub() SQLSelectDT("Select * from NoSuchTable", "frmMailTest", "LoadMailTest"),
-                                               Sub(f)
-                                                   If TypeOf f Is dlgShowError Then f.Controls.Find(szButton, True).Cast(Of Button).Single().PerformClick()
-                                               End Sub)
-                   Finally
-                       CloseForms()
-                   End Try
+                   OpenDatabaseSelect()
+                   lstShown = Ui.Answering(Sub() SQLSelectDT("Select * from NoSuchTable", "frmMailTest", "LoadMailTest"),
+                                           Sub(f)
+                                               If TypeOf f Is dlgShowError Then f.Controls.Find(szButton, True).Cast(Of Button).Single().PerformClick()
+                                           End Sub)
                End Sub)
         Return lstShown
     End Function
@@ -51,7 +47,6 @@ Public Class ErrorDialogTests
         Ui.Run(Sub()
                    OpenDatabaseSelect()
                    SQLExecute("UPDATE Operator SET EMailAddress = NULL WHERE ID = 'CONV'")
-                   CloseForms()
                End Sub)
         Dim lstShown As List(Of Ui.ShownForm)
         Try
@@ -60,7 +55,6 @@ Public Class ErrorDialogTests
             Ui.Run(Sub()
                        OpenDatabaseSelect()
                        SQLExecute("UPDATE Operator SET EMailAddress = 'conv.operator@raldevio.example' WHERE ID = 'CONV'")
-                       CloseForms()
                    End Sub)
         End Try
         Assert.Equal(2, lstShown.Count)

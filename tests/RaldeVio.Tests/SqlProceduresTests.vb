@@ -6,49 +6,37 @@ Public Class SqlProceduresTests
     <Fact>
     Public Sub FailingSelectShowsTheErrorDialogWithTheSqlText()
         Ui.Run(Sub()
-                   Try
-                       OpenDatabaseSelect()
-                       Dim dtResult As DataTable = Nothing
-                       Dim lstShown As List(Of Ui.ShownForm) = Ui.Answering(Sub() dtResult = SQLSelectDT("Select * from NoSuchTable", "frmTest", "LoadTest"))
-                       Assert.Null(dtResult)
-                       Assert.Equal("dlgShowError", lstShown.Single().TypeName)
-                       Assert.Contains("frmTest", lstShown.Single().Text)
-                       Assert.Contains("LoadTest", lstShown.Single().Text)
-                       Assert.Contains("Select * from NoSuchTable", lstShown.Single().Text)
-                       Assert.Contains("no such table: NoSuchTable", lstShown.Single().Text)
-                   Finally
-                       CloseForms()
-                   End Try
+                   OpenDatabaseSelect()
+                   Dim dtResult As DataTable = Nothing
+                   Dim lstShown As List(Of Ui.ShownForm) = Ui.Answering(Sub() dtResult = SQLSelectDT("Select * from NoSuchTable", "frmTest", "LoadTest"))
+                   Assert.Null(dtResult)
+                   Assert.Equal("dlgShowError", lstShown.Single().TypeName)
+                   Assert.Contains("frmTest", lstShown.Single().Text)
+                   Assert.Contains("LoadTest", lstShown.Single().Text)
+                   Assert.Contains("Select * from NoSuchTable", lstShown.Single().Text)
+                   Assert.Contains("no such table: NoSuchTable", lstShown.Single().Text)
                End Sub)
     End Sub
 
     <Fact>
     Public Sub FailingExecuteShowsTheErrorDialogAndReturnsMinusOne()
         Ui.Run(Sub()
-                   Try
-                       OpenDatabaseSelect()
-                       Dim nRows As Integer = 0
-                       Dim lstShown As List(Of Ui.ShownForm) = Ui.Answering(Sub() nRows = SQLExecute("UPDATE NoSuchTable SET Name = 'x'"))
-                       Assert.Equal(-1, nRows)
-                       Assert.Contains("SQLExecute", lstShown.Single().Text)
-                       Assert.Contains("UPDATE NoSuchTable SET Name = 'x'", lstShown.Single().Text)
-                   Finally
-                       CloseForms()
-                   End Try
+                   OpenDatabaseSelect()
+                   Dim nRows As Integer = 0
+                   Dim lstShown As List(Of Ui.ShownForm) = Ui.Answering(Sub() nRows = SQLExecute("UPDATE NoSuchTable SET Name = 'x'"))
+                   Assert.Equal(-1, nRows)
+                   Assert.Contains("SQLExecute", lstShown.Single().Text)
+                   Assert.Contains("UPDATE NoSuchTable SET Name = 'x'", lstShown.Single().Text)
                End Sub)
     End Sub
 
     <Fact>
     Public Sub ExecuteReturnsTheRowsAffected()
         Ui.Run(Sub()
-                   Try
-                       OpenDatabaseSelect()
-                       Assert.Equal(3, SQLExecute("UPDATE Location SET Name = Name WHERE IsProductionLocation = 1"))
-                       Dim dtResult As DataTable = SQLSelectDT("Select LocCode from Location where Inactive = 1", "frmTest", "LoadTest")
-                       Assert.Equal("W03", dtResult.Rows.Cast(Of DataRow).Single()("LocCode"))
-                   Finally
-                       CloseForms()
-                   End Try
+                   OpenDatabaseSelect()
+                   Assert.Equal(3, SQLExecute("UPDATE Location SET Name = Name WHERE IsProductionLocation = 1"))
+                   Dim dtResult As DataTable = SQLSelectDT("Select LocCode from Location where Inactive = 1", "frmTest", "LoadTest")
+                   Assert.Equal("W03", dtResult.Rows.Cast(Of DataRow).Single()("LocCode"))
                End Sub)
     End Sub
 

@@ -15,6 +15,9 @@ Public Module Ui
         Public Text As String
     End Class
 
+    ''' <summary>
+    ''' Runs oAction on the UI thread, then closes every form it left open.
+    ''' </summary>
     Public Sub Run(ByVal oAction As Action)
         If oInvoker Is Nothing Then
             Dim oReady As New ManualResetEvent(False)
@@ -35,6 +38,8 @@ Public Module Ui
                                 oAction()
                             Catch ex As Exception
                                 exFailure = ex
+                            Finally
+                                CloseForms()
                             End Try
                         End Sub)
         If exFailure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(exFailure).Throw()
