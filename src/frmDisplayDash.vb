@@ -60,8 +60,6 @@ Public Class frmDisplayDash
     ''' This fires once per tile, so a refresh re-lays-out the panel for each tile added.
     ''' </summary>
     Private Sub FlowLayoutPanel1_ControlAdded(sender As Object, e As System.Windows.Forms.ControlEventArgs) Handles flwDash.ControlAdded
-        ResizeControls()
-
         ResizeDashPanel()
 
         ' With three or more tiles, only the newest tile is scaled, and its fonts are copied to

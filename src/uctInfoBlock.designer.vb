@@ -49,14 +49,14 @@ Partial Class uctInfoBlock
         Me.TableLayoutPanel1.Controls.Add(Me.lblWDOCaption, 0, 3)
         Me.TableLayoutPanel1.Controls.Add(Me.lblWDO, 1, 3)
         Me.TableLayoutPanel1.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.TableLayoutPanel1.Location = New System.Drawing.Point(0, 40)
+        Me.TableLayoutPanel1.Location = New System.Drawing.Point(12, 40)
         Me.TableLayoutPanel1.Name = "TableLayoutPanel1"
         Me.TableLayoutPanel1.RowCount = 4
         Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 25.0!))
         Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 25.0!))
         Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 25.0!))
         Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 25.0!))
-        Me.TableLayoutPanel1.Size = New System.Drawing.Size(250, 200)
+        Me.TableLayoutPanel1.Size = New System.Drawing.Size(226, 200)
         Me.TableLayoutPanel1.TabIndex = 1
         '
         'lblHeader
@@ -64,9 +64,9 @@ Partial Class uctInfoBlock
         Me.lblHeader.Dock = System.Windows.Forms.DockStyle.Top
         Me.lblHeader.Font = New System.Drawing.Font("Segoe UI", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblHeader.ForeColor = System.Drawing.Color.White
-        Me.lblHeader.Location = New System.Drawing.Point(0, 0)
+        Me.lblHeader.Location = New System.Drawing.Point(12, 0)
         Me.lblHeader.Name = "lblHeader"
-        Me.lblHeader.Size = New System.Drawing.Size(250, 40)
+        Me.lblHeader.Size = New System.Drawing.Size(226, 40)
         Me.lblHeader.TabIndex = 0
         Me.lblHeader.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -153,7 +153,9 @@ Partial Class uctInfoBlock
         Me.BackColor = System.Drawing.Color.Black
         Me.Controls.Add(Me.TableLayoutPanel1)
         Me.Controls.Add(Me.lblHeader)
+        Me.Margin = New System.Windows.Forms.Padding(0)
         Me.Name = "uctInfoBlock"
+        Me.Padding = New System.Windows.Forms.Padding(12, 0, 12, 0)
         Me.Size = New System.Drawing.Size(250, 240)
         Me.TableLayoutPanel1.ResumeLayout(False)
         Me.ResumeLayout(False)

@@ -22,6 +22,9 @@ Public Class DashboardTests
                    Assert.Equal({Color.Chartreuse, Color.Yellow, Color.Red}, lstTiles.Select(Function(t) t.lblUnits.ForeColor))
                    ' The newest tile's fonts are copied to every tile.
                    Assert.All(lstTiles, Sub(t) Assert.Same(lstTiles.Last().HoursFont, t.HoursFont))
+                   ' The row of tiles is centred in Panel8 and may be wider than it by the form's border; the
+                   ' tiles' padding keeps every caption and figure inside.
+                   Assert.All(lstTiles, Sub(t) Assert.True(frmDash.Panel8.ClientRectangle.Contains(frmDash.Panel8.RectangleToClient(t.TableLayoutPanel1.RectangleToScreen(t.TableLayoutPanel1.ClientRectangle))), t.lblHeader.Text))
 
                    Dim lstRows As List(Of uctInfoRow) = Rows(frmDash)
                    Assert.Equal({"Today", "Week"}, lstRows.Select(Function(r) r.lblHeader.Text))
@@ -37,6 +40,18 @@ Public Class DashboardTests
         Ui.Run(Sub()
                    Dim frmDash As frmDisplayDash = OpenDashboard("<All Locations>")
                    Assert.Equal({"Body", "Body", "Paint", "Paint", "Detail", "Detail"}, Tiles(frmDash).Select(Function(t) t.lblHeader.Text))
+                   ' Six tiles are narrower than designed: the fonts shrink by the tile width over the designed
+                   ' width, and every figure fits its label.
+                   Dim uctDesigned As New uctInfoBlock()
+                   Assert.All(Tiles(frmDash), Sub(t)
+                                                  Dim nRatio As Single = CSng(t.Width / uctDesigned.Width)
+                                                  Assert.True(nRatio < 1)
+                                                  Assert.Equal({uctDesigned.HeaderFont.Size * nRatio, uctDesigned.HoursFont.Size * nRatio, uctDesigned.MediumHeaders.Size * nRatio, uctDesigned.UnitsTPUTFont.Size * nRatio}, {t.HeaderFont.Size, t.HoursFont.Size, t.MediumHeaders.Size, t.UnitsTPUTFont.Size})
+                                                  For Each lblFigure As Label In {t.lblHours, t.lblUnits, t.lblTPUT, t.lblWDO}
+                                                      Assert.True(TextRenderer.MeasureText(lblFigure.Text, lblFigure.Font).Width <= lblFigure.Width, lblFigure.Text)
+                                                  Next
+                                              End Sub)
+                   uctDesigned.Dispose()
                    ' An unknown colour code shows white.
                    Assert.Equal(Color.White, Tiles(frmDash)(5).lblUnits.ForeColor)
                    Assert.Equal({"55", "235"}, Rows(frmDash).Select(Function(r) r.lblReady.Text))

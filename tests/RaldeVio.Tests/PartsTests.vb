@@ -5,7 +5,7 @@
 Public Class PartsTests
 
     <Fact>
-    Public Sub TileShowsItsBlockAndScalesItsFonts()
+    Public Sub TileShowsItsBlock()
         Ui.Run(Sub()
                    Dim uctTile As New uctInfoBlock()
                    Assert.Equal("", uctTile.lblHeader.Text)
@@ -15,16 +15,6 @@ Public Class PartsTests
                    Assert.Equal({"Body", "1235", "(5)", "15400", "3"}, {uctTile.lblHeader.Text, uctTile.lblHours.Text, uctTile.lblUnits.Text, uctTile.lblTPUT.Text, uctTile.lblWDO.Text})
                    Assert.Equal(Color.Red, uctTile.lblHours.ForeColor)
                    Assert.Equal(Color.Chartreuse, uctTile.lblUnits.ForeColor)
-
-                   Dim afSizes() As Single = {uctTile.HeaderFont.Size, uctTile.HoursFont.Size, uctTile.MediumHeaders.Size, uctTile.UnitsTPUTFont.Size}
-                   uctTile.ScaleFont("w")
-                   Assert.Equal(afSizes(0), uctTile.HeaderFont.Size)
-                   uctTile.OrigWidth = uctTile.Width
-                   uctTile.Width *= 2
-                   uctTile.ScaleFont("w")
-                   Assert.Equal(afSizes.Select(Function(f) f * 2), {uctTile.HeaderFont.Size, uctTile.HoursFont.Size, uctTile.MediumHeaders.Size, uctTile.UnitsTPUTFont.Size})
-                   Assert.Same(uctTile.MediumHeaders, uctTile.lblWDOCaption.Font)
-                   Assert.Same(uctTile.UnitsTPUTFont, uctTile.lblTPUT.Font)
                    uctTile.Dispose()
                End Sub)
     End Sub
