@@ -64,10 +64,10 @@ Public Class uctInfoBlock
     End Property
 
     ''' <summary>
-    ''' "w" scales every font by Width / OrigWidth. Nothing changes before OrigWidth is set.
+    ''' "w" scales every font by Width / OrigWidth.
     ''' </summary>
     Public Sub ScaleFont(ByVal szDirection As String)
-        If szDirection <> "w" OrElse OrigWidth <= 0 Then Exit Sub
+        If szDirection <> "w" Then Exit Sub
 
         Dim nRatio As Single = CSng(Me.Width / OrigWidth)
         HeaderFont = New Font(HeaderFont.FontFamily, HeaderFont.Size * nRatio, HeaderFont.Style)
