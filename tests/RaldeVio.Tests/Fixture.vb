@@ -7,13 +7,13 @@ Public Module Fixture
     Public ReadOnly RaldeVioDirectory As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "RaldeVio")
     Public ReadOnly ConnectionStringsFile As String = Path.Combine(RaldeVioDirectory, "ZENVODORConnectionStrings.xml")
     ''' <summary>
-    ''' Where .ci/run and stubs/run have the SMTP sink print what it receives.
-    ''' </summary>
-    ''' <summary>
     ''' The licence stand-in that .ci/run and stubs/run start.
     ''' </summary>
     Public ReadOnly LicenceUrl As String = "http://127.0.0.1:8731/ZENVODORCollHttp.svc/"
-    Public ReadOnly MailLog As String = If(Environment.GetEnvironmentVariable("RALDEVIO_MAIL_LOG"), "/tmp/raldevio/mail.log")
+    ''' <summary>
+    ''' Where .ci/run and stubs/run have the SMTP sink print what it receives.
+    ''' </summary>
+    Public ReadOnly MailLog As String = "/tmp/raldevio/mail.log"
 
     Public Function RepositoryFile(ByVal szRelativePath As String) As String
         Dim oDirectory As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
