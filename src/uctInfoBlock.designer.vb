@@ -37,6 +37,7 @@ Partial Class uctInfoBlock
         '
         'TableLayoutPanel1
         '
+        Me.TableLayoutPanel1.AutoSize = True
         Me.TableLayoutPanel1.ColumnCount = 2
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 35.0!))
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 65.0!))
@@ -48,14 +49,14 @@ Partial Class uctInfoBlock
         Me.TableLayoutPanel1.Controls.Add(Me.lblTPUT, 1, 2)
         Me.TableLayoutPanel1.Controls.Add(Me.lblWDOCaption, 0, 3)
         Me.TableLayoutPanel1.Controls.Add(Me.lblWDO, 1, 3)
-        Me.TableLayoutPanel1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TableLayoutPanel1.Dock = System.Windows.Forms.DockStyle.Top
         Me.TableLayoutPanel1.Location = New System.Drawing.Point(12, 40)
         Me.TableLayoutPanel1.Name = "TableLayoutPanel1"
         Me.TableLayoutPanel1.RowCount = 4
-        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 25.0!))
-        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 25.0!))
-        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 25.0!))
-        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 25.0!))
+        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.AutoSize))
+        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.AutoSize))
+        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.AutoSize))
+        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.AutoSize))
         Me.TableLayoutPanel1.Size = New System.Drawing.Size(226, 200)
         Me.TableLayoutPanel1.TabIndex = 1
         '
@@ -72,6 +73,7 @@ Partial Class uctInfoBlock
         '
         'lblHoursCaption
         '
+        Me.lblHoursCaption.AutoSize = True
         Me.lblHoursCaption.Dock = System.Windows.Forms.DockStyle.Fill
         Me.lblHoursCaption.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblHoursCaption.ForeColor = System.Drawing.Color.White
@@ -82,6 +84,7 @@ Partial Class uctInfoBlock
         '
         'lblHours
         '
+        Me.lblHours.AutoSize = True
         Me.lblHours.Dock = System.Windows.Forms.DockStyle.Fill
         Me.lblHours.Font = New System.Drawing.Font("Segoe UI", 26.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblHours.ForeColor = System.Drawing.Color.White
@@ -91,6 +94,7 @@ Partial Class uctInfoBlock
         '
         'lblUnitsCaption
         '
+        Me.lblUnitsCaption.AutoSize = True
         Me.lblUnitsCaption.Dock = System.Windows.Forms.DockStyle.Fill
         Me.lblUnitsCaption.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblUnitsCaption.ForeColor = System.Drawing.Color.White
@@ -101,6 +105,7 @@ Partial Class uctInfoBlock
         '
         'lblUnits
         '
+        Me.lblUnits.AutoSize = True
         Me.lblUnits.Dock = System.Windows.Forms.DockStyle.Fill
         Me.lblUnits.Font = New System.Drawing.Font("Segoe UI", 20.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblUnits.ForeColor = System.Drawing.Color.White
@@ -110,6 +115,7 @@ Partial Class uctInfoBlock
         '
         'lblTPUTCaption
         '
+        Me.lblTPUTCaption.AutoSize = True
         Me.lblTPUTCaption.Dock = System.Windows.Forms.DockStyle.Fill
         Me.lblTPUTCaption.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblTPUTCaption.ForeColor = System.Drawing.Color.White
@@ -120,6 +126,7 @@ Partial Class uctInfoBlock
         '
         'lblTPUT
         '
+        Me.lblTPUT.AutoSize = True
         Me.lblTPUT.Dock = System.Windows.Forms.DockStyle.Fill
         Me.lblTPUT.Font = New System.Drawing.Font("Segoe UI", 20.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblTPUT.ForeColor = System.Drawing.Color.White
@@ -129,6 +136,7 @@ Partial Class uctInfoBlock
         '
         'lblWDOCaption
         '
+        Me.lblWDOCaption.AutoSize = True
         Me.lblWDOCaption.Dock = System.Windows.Forms.DockStyle.Fill
         Me.lblWDOCaption.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblWDOCaption.ForeColor = System.Drawing.Color.White
@@ -139,6 +147,7 @@ Partial Class uctInfoBlock
         '
         'lblWDO
         '
+        Me.lblWDO.AutoSize = True
         Me.lblWDO.Dock = System.Windows.Forms.DockStyle.Fill
         Me.lblWDO.Font = New System.Drawing.Font("Segoe UI", 20.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblWDO.ForeColor = System.Drawing.Color.White

@@ -76,6 +76,13 @@ Public Class uctInfoBlock
         UnitsTPUTFont = New Font(UnitsTPUTFont.FontFamily, UnitsTPUTFont.Size * nRatio, UnitsTPUTFont.Style)
     End Sub
 
+    ''' <summary>
+    ''' The table grows with its fonts, and the tile's height follows it.
+    ''' </summary>
+    Private Sub TableLayoutPanel1_Resize(sender As Object, e As EventArgs) Handles TableLayoutPanel1.Resize
+        Me.Height = TableLayoutPanel1.Bottom
+    End Sub
+
     Private Sub DisplayData()
         If m_BlockData Is Nothing Then Exit Sub
 

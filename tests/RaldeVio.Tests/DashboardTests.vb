@@ -67,6 +67,8 @@ Public Class DashboardTests
                    Assert.True(frmDash.Timer1.Enabled)
                    Assert.Equal(120000, frmDash.Timer1.Interval)
                    Dim lstBefore As List(Of uctInfoBlock) = Tiles(frmDash)
+                   ' As F11 gives on this screen: the rebuilt tiles are wider than designed.
+                   frmDash.Width = 1280
                    SQLExecute("UPDATE DCRWIP SET LaborHours = 90 WHERE LocCode = 'S02' AND Code = 'BODY'")
                    Try
                        CallPrivate(frmDash.Timer1, "OnTick", EventArgs.Empty)
@@ -77,6 +79,17 @@ Public Class DashboardTests
                    Assert.Equal(lstBefore.Select(Function(t) t.lblHeader.Text), lstAfter.Select(Function(t) t.lblHeader.Text))
                    Assert.DoesNotContain(lstAfter(0), lstBefore)
                    Assert.Equal("90", lstAfter(0).lblHours.Text)
+                   ' The larger fonts grow the tile's rows, so every caption and figure holds its text.
+                   Dim uctDesigned As New uctInfoBlock()
+                   Assert.All(lstAfter, Sub(t)
+                                            Assert.True(t.HoursFont.Size > uctDesigned.HoursFont.Size)
+                                            For Each lblCell As Label In t.TableLayoutPanel1.Controls
+                                                Dim sizeText As Size = TextRenderer.MeasureText(lblCell.Text, lblCell.Font)
+                                                Assert.True(sizeText.Width <= lblCell.Width AndAlso sizeText.Height <= lblCell.Height, lblCell.Name)
+                                            Next
+                                            Assert.True(t.TableLayoutPanel1.Bottom <= t.Height)
+                                        End Sub)
+                   uctDesigned.Dispose()
                    Assert.Equal(2, Rows(frmDash).Count)
                    Assert.True(frmDash.Panel3.Visible)
                End Sub)
