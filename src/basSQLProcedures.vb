@@ -78,22 +78,21 @@ Module basSQLProcedures
 
         Else
 
-            Using cn As SqlConnection = New SqlConnection(basConstants.gszConnectionstring)
-                ' Open sits outside the Try, so a failure to connect reaches the caller as an
-                ' exception instead of showing the dialog.
-                cn.Open()
-                Try
-                    Dim cmdSQL = New SqlCommand(SQL, cn)
-                    dr = cmdSQL.ExecuteReader
-                    SQLSelectDR = dr
-                Catch ex As Exception
-                    DisplayError(ex, "Loc1", SQL.ToString)
-                    SQLSelectDR = Nothing
-                Finally
-                    cn.Close()
-                    cn.Dispose()
-                End Try
-            End Using
+            ' The connection stays open for the returned reader, and closing the reader closes it.
+            Dim cn As SqlConnection = New SqlConnection(basConstants.gszConnectionstring)
+            ' Open sits outside the Try, so a failure to connect reaches the caller as an
+            ' exception instead of showing the dialog.
+            cn.Open()
+            Try
+                Dim cmdSQL = New SqlCommand(SQL, cn)
+                dr = cmdSQL.ExecuteReader(CommandBehavior.CloseConnection)
+                SQLSelectDR = dr
+            Catch ex As Exception
+                DisplayError(ex, "Loc1", SQL.ToString)
+                SQLSelectDR = Nothing
+                cn.Close()
+                cn.Dispose()
+            End Try
 
         End If
 

@@ -41,6 +41,18 @@ Public Class SqlProceduresTests
     End Sub
 
     <Fact>
+    Public Sub SelectDRReturnsAReaderOverTheRows()
+        Ui.Run(Sub()
+                   OpenDatabaseSelect()
+                   Using dr As SqlClient.SqlDataReader = SQLSelectDR("Select LocCode from Location where Inactive = 1", "frmTest", "LoadTest")
+                       Assert.True(dr.Read())
+                       Assert.Equal("W03", dr("LocCode"))
+                       Assert.False(dr.Read())
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub SelectsWithoutAConnectionStringReturnNothing()
         Dim szConnection As String = gszConnectionstring
         gszConnectionstring = Nothing
