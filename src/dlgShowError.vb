@@ -53,7 +53,7 @@ Public Class dlgShowError
 
     Public WriteOnly Property ErrorNumber() As Integer
         Set(ByVal Value As Integer)
-            nErrorNumber = Err.Number
+            nErrorNumber = Value
         End Set
     End Property
 
@@ -337,6 +337,8 @@ Public Class dlgShowError
             'Now release the Graphics and their HDC readapting to other API's.
             g.ReleaseHdc(FormGraphics)
             BitmapGraphics.ReleaseHdc(BitmapGraphicsHDC)
+            BitmapGraphics.Dispose()
+            g.Dispose()
 
 
         Catch ex As Exception

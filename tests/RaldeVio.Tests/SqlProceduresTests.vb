@@ -19,6 +19,17 @@ Public Class SqlProceduresTests
     End Sub
 
     <Fact>
+    Public Sub ErrorDialogShowsTheErrorNumberItIsGiven()
+        Ui.Run(Sub()
+                   Using dlgError As New dlgShowError("frmTest", "LoadTest", "Message")
+                       dlgError.ErrorNumber = 547
+                       dlgError.Show()
+                       Assert.Equal("547", dlgError.lErrorNumber.Text)
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub FailingExecuteShowsTheErrorDialogAndReturnsMinusOne()
         Ui.Run(Sub()
                    OpenDatabaseSelect()
