@@ -114,7 +114,7 @@ Public Class frmDisplayDash
                 ResizeDashPanel()
             Else
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.Sizable
-                Me.TopMost = True
+                Me.TopMost = False
                 Me.Size = sizeOriginal
                 bFullScreen = False
                 Me.WindowState = FormWindowState.Normal
@@ -269,9 +269,15 @@ Public Class frmDisplayDash
     Private Sub CheckData()
         Dim sqlBooked As New System.Text.StringBuilder
 
-        ' Clearing fires ControlRemoved, which runs ResizeDashPanel for each removed tile.
+        ' Clearing fires ControlRemoved, which runs ResizeDashPanel for each removed tile. Clear
+        ' does not dispose what it removes, so the old tiles and rows are disposed after it.
+        Dim aryRemoved As New ArrayList(flwDash.Controls)
+        aryRemoved.AddRange(flwRows.Controls)
         flwDash.Controls.Clear()
         flwRows.Controls.Clear()
+        For Each c As Control In aryRemoved
+            c.Dispose()
+        Next
 
         sqlBooked.Append("Select * from dsbSections Order By BlockOrRow Desc, SectionOrder Asc")
 

@@ -67,6 +67,7 @@ Public Class DashboardTests
                    Assert.True(frmDash.Timer1.Enabled)
                    Assert.Equal(120000, frmDash.Timer1.Interval)
                    Dim lstBefore As List(Of uctInfoBlock) = Tiles(frmDash)
+                   Dim lstRowsBefore As List(Of uctInfoRow) = Rows(frmDash)
                    ' As F11 gives on this screen: the rebuilt tiles are wider than designed.
                    frmDash.Width = 1280
                    SQLExecute("UPDATE DCRWIP SET LaborHours = 90 WHERE LocCode = 'S02' AND Code = 'BODY'")
@@ -78,6 +79,9 @@ Public Class DashboardTests
                    Dim lstAfter As List(Of uctInfoBlock) = Tiles(frmDash)
                    Assert.Equal(lstBefore.Select(Function(t) t.lblHeader.Text), lstAfter.Select(Function(t) t.lblHeader.Text))
                    Assert.DoesNotContain(lstAfter(0), lstBefore)
+                   ' The old tiles and rows are disposed, so their window handles are released.
+                   Assert.All(lstBefore, Sub(t) Assert.True(t.IsDisposed))
+                   Assert.All(lstRowsBefore, Sub(r) Assert.True(r.IsDisposed))
                    Assert.Equal("90", lstAfter(0).lblHours.Text)
                    ' The larger fonts grow the tile's rows, so every caption and figure holds its text.
                    Dim uctDesigned As New uctInfoBlock()
