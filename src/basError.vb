@@ -24,6 +24,7 @@ Module basError
             Case Windows.Forms.DialogResult.Cancel
                 'take no action.
         End Select
+        fError.Dispose()
 
     End Sub
     Public Sub DisplayError(ByVal ObjectName As String, ByVal ProcedureName As String, ByVal MessageText As String)
@@ -41,6 +42,7 @@ Module basError
             Case Windows.Forms.DialogResult.Cancel
                 'take no action.
         End Select
+        fError.Dispose()
 
     End Sub
     ''' <summary>
@@ -61,6 +63,7 @@ Module basError
             Case Windows.Forms.DialogResult.Cancel
                 'take no action.
         End Select
+        fError.Dispose()
 
     End Sub
 

@@ -4,10 +4,7 @@ Public Class clsInfoRowFields
     Public nInput As Decimal
     Public nInputCount As Integer
     Public nOutput As Decimal
-    ''' <summary>
-    ''' Stored as Integer although Profit is exposed as Decimal, so fractions are lost on write.
-    ''' </summary>
-    Public nProfit As Integer
+    Public nProfit As Decimal
     Public nTPUT As Integer
 
     Public Sub New()
@@ -89,9 +86,7 @@ Public Class clsInfoRow
             Return Convert.ToDecimal(m_InfoRow.nProfit)
         End Get
         Set(ByVal value As Decimal)
-            ' Convert.ToInt32 rounds half to even: 12.5 becomes 12, 13.5 becomes 14 and 12.7
-            ' becomes 13. Values outside the Int32 range throw OverflowException.
-            m_InfoRow.nProfit = Convert.ToInt32(value)
+            m_InfoRow.nProfit = value
         End Set
     End Property
 

@@ -104,6 +104,7 @@ Public Class frmDatabaseSelect
                 Else
                     MsgBox("Unable to find connection string settings, please contact Lormevel support!")
                     Application.Exit()
+                    Exit Sub
                 End If
             End If
 
