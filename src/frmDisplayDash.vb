@@ -59,7 +59,7 @@ Public Class frmDisplayDash
     ''' <summary>
     ''' This fires once per tile, so a refresh re-lays-out the panel for each tile added.
     ''' </summary>
-    Private Sub FlowLayoutPanel1_ControlAdded(sender As Object, e As System.Windows.Forms.ControlEventArgs) Handles flwDash.ControlAdded
+    Private Sub flwDash_ControlAdded(sender As Object, e As System.Windows.Forms.ControlEventArgs) Handles flwDash.ControlAdded
         ResizeDashPanel()
 
         ' With three or more tiles, only the newest tile is scaled, and its fonts are copied to
@@ -79,7 +79,7 @@ Public Class frmDisplayDash
         End If
     End Sub
 
-    Private Sub FlowLayoutPanel1_ControlRemoved(sender As Object, e As System.Windows.Forms.ControlEventArgs) Handles flwDash.ControlRemoved
+    Private Sub flwDash_ControlRemoved(sender As Object, e As System.Windows.Forms.ControlEventArgs) Handles flwDash.ControlRemoved
 
         ResizeDashPanel()
 
