@@ -51,7 +51,7 @@ Module basSQLProcedures
                     ' The dialog is modal, so the function returns only after the user dismisses
                     ' it. ex.ToString includes the stack trace, and the SQL text is shown
                     ' alongside it.
-                    DisplayError(gszConnectionstring, ObjectName, ProcedureName, ex.ToString, SQL.ToString)
+                    DisplayError(gszConnectionstring, ObjectName, ProcedureName, ex.ToString, SQL)
                     SQLSelectDT = Nothing
                 Finally
                     cn.Close()
@@ -70,8 +70,6 @@ Module basSQLProcedures
     'This function needs to be discontinued, and SqlExecute should be used instead.
     Public Function SQLSelectDR(ByVal SQL As String, ByVal ObjectName As String, ByVal ProcedureName As String) As SqlDataReader
 
-        Dim dr As SqlDataReader
-
         If basConstants.gszConnectionstring Is Nothing Then
 
             SQLSelectDR = Nothing
@@ -85,10 +83,9 @@ Module basSQLProcedures
             cn.Open()
             Try
                 Dim cmdSQL = New SqlCommand(SQL, cn)
-                dr = cmdSQL.ExecuteReader(CommandBehavior.CloseConnection)
-                SQLSelectDR = dr
+                SQLSelectDR = cmdSQL.ExecuteReader(CommandBehavior.CloseConnection)
             Catch ex As Exception
-                DisplayError(ex, "Loc1", SQL.ToString)
+                DisplayError(ex, "Loc1", SQL)
                 SQLSelectDR = Nothing
                 cn.Close()
                 cn.Dispose()
@@ -108,14 +105,13 @@ Module basSQLProcedures
                 Dim cmd = New SqlCommand(sql, cn)
                 ' ExecuteNonQuery also returns -1 for statements other than INSERT, UPDATE and
                 ' DELETE, so -1 alone does not mean the command failed.
-                Dim rowsAffected As Integer = cmd.ExecuteNonQuery()
-                SQLExecute = rowsAffected
+                SQLExecute = cmd.ExecuteNonQuery()
 
                 cmd.Dispose()
 
             Catch ex As Exception
                 SQLExecute = -1
-                DisplayError(ex, "SQLExecute", sql.ToString)
+                DisplayError(ex, "SQLExecute", sql)
             Finally
                 cn.Close()
                 cn.Dispose()

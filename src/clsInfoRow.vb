@@ -83,7 +83,7 @@ Public Class clsInfoRow
 
     Public Property Profit() As Decimal
         Get
-            Return Convert.ToDecimal(m_InfoRow.nProfit)
+            Return m_InfoRow.nProfit
         End Get
         Set(ByVal value As Decimal)
             m_InfoRow.nProfit = value

@@ -70,7 +70,7 @@ Public Class frmDatabaseSelect
             For Each onenode In selectedNodes
 
                 code = onenode.Attributes.GetNamedItem("value").Value
-                description = code.ToString
+                description = code
                 other1 = onenode.ChildNodes.Item(0).OuterXml
                 other2 = onenode.ChildNodes.Item(1).OuterXml
 
@@ -113,7 +113,7 @@ Public Class frmDatabaseSelect
             For Each onenode In selectedNodes
 
                 code = onenode.Attributes.GetNamedItem("value").Value
-                description = code.ToString
+                description = code
                 other1 = onenode.ChildNodes.Item(0).OuterXml
                 other2 = onenode.ChildNodes.Item(1).OuterXml
 
