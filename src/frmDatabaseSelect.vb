@@ -57,8 +57,6 @@ Public Class frmDatabaseSelect
         Dim other4 As String = ""
         Dim other5 As String = ""
 
-        Dim webClient As New System.Net.WebClient
-
         Dim stream As IO.Stream = Nothing
 
         If Not (stream Is Nothing) Then
@@ -196,14 +194,6 @@ Public Class frmDatabaseSelect
         Next
 
         LoadLocations()
-
-        Try
-
-
-        Catch ex As Exception
-
-
-        End Try
 
     End Sub
 
