@@ -1,6 +1,6 @@
 ''' <summary>
-''' Job 1 and job 2: the start in activation mode, and the licence check against its stand-in,
-''' which always refuses; then the download steps that lie behind the check.
+''' The start in activation mode, and the licence check against its stand-in, which always
+''' refuses; then the download steps that lie behind the check.
 ''' </summary>
 Public Class ActivationTests
 

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Jobs 5 to 7: the dashboard that Start opens, its refresh, and its keys and mouse.
+''' The dashboard that Start opens, its refresh, and its keys and mouse.
 ''' </summary>
 Public Class DashboardTests
 

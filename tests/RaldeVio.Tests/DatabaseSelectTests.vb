@@ -1,6 +1,6 @@
 ''' <summary>
-''' Job 3 and job 4: the databases from ZENVODORConnectionStrings.xml, and the locations from SQL
-''' Server (its stand-in).
+''' The databases from ZENVODORConnectionStrings.xml, and the locations from SQL Server (its
+''' stand-in).
 ''' </summary>
 Public Class DatabaseSelectTests
 

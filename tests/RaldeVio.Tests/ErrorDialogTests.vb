@@ -1,6 +1,6 @@
 ''' <summary>
-''' Jobs 9 and 10: the error dialog's E-Mail, through the mail server that Preferences names (the
-''' SMTP sink), and Print, to the default printer (CUPS-PDF).
+''' The error dialog's E-Mail, through the mail server that Preferences names (the SMTP sink),
+''' and Print, to the default printer (CUPS-PDF).
 ''' </summary>
 Public Class ErrorDialogTests
 

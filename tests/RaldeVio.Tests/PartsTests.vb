@@ -1,5 +1,5 @@
 ''' <summary>
-''' The parts the jobs rest on: the dashboard tile, the connection-string decryption and the combo
+''' The parts the forms rest on: the dashboard tile, the connection-string decryption and the combo
 ''' item.
 ''' </summary>
 Public Class PartsTests

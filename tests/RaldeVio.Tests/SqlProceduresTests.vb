@@ -1,5 +1,5 @@
 ''' <summary>
-''' Job 8 and job 11: the SQL helpers of basSQLProcedures and the error dialog they open.
+''' The SQL helpers of basSQLProcedures and the error dialog they open.
 ''' </summary>
 Public Class SqlProceduresTests
 
