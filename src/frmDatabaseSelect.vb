@@ -48,7 +48,7 @@ Public Class frmDatabaseSelect
         Dim xmlDoc As New XmlDocument
         Dim selectedNodes As XmlNodeList
         Dim onenode As XmlNode
-        Dim pts As New ArrayList
+        Dim aryDatabases As New ArrayList
         Dim code As String = ""
         Dim description As String = ""
         Dim other1 As String = ""
@@ -78,11 +78,11 @@ Public Class frmDatabaseSelect
 
                 End Try
 
-                pts.Add(New clsCombo(code, description, other1, other2, other3))
+                aryDatabases.Add(New clsCombo(code, description, other1, other2, other3))
 
             Next
 
-            cboDatabaseList.DataSource = pts
+            cboDatabaseList.DataSource = aryDatabases
             cboDatabaseList.DisplayMember = "Description"
             cboDatabaseList.ValueMember = "Code"
             ' Throws when the file has no database elements.
@@ -127,11 +127,11 @@ Public Class frmDatabaseSelect
 
                 End Try
 
-                pts.Add(New clsCombo(code, description, other1, other2, other3, other4, other5))
+                aryDatabases.Add(New clsCombo(code, description, other1, other2, other3, other4, other5))
 
             Next
 
-            cboDatabaseList.DataSource = pts
+            cboDatabaseList.DataSource = aryDatabases
             cboDatabaseList.DisplayMember = "Description"
             cboDatabaseList.ValueMember = "Code"
             cboDatabaseList.SelectedIndex = 0
@@ -139,14 +139,14 @@ Public Class frmDatabaseSelect
         End If
 
         xmlDoc = Nothing
-        pts = Nothing
+        aryDatabases = Nothing
 
     End Sub
 
     Private Sub btnStart_Click(sender As Object, e As EventArgs) Handles btnStart.Click
 
-        Dim frmB As New frmDisplayDash()
-        frmB.Show()
+        Dim frmDash As New frmDisplayDash()
+        frmDash.Show()
 
     End Sub
 

@@ -124,8 +124,8 @@ Public Class frmDisplayDash
     End Sub
 
     Private Sub frmDisplayDash_MouseDoubleClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDoubleClick
-        Dim uctA As New uctInfoBlock
-        flwDash.Controls.Add(uctA)
+        Dim dashBlock As New uctInfoBlock
+        flwDash.Controls.Add(dashBlock)
     End Sub
 
     ''' <summary>
@@ -225,10 +225,10 @@ Public Class frmDisplayDash
 
         sqlRowBlock.AppendFormat("Exec dbo.DCRLoadDSBRow '{0}'", Replace(gLocCode, "'", "''"))
 
-        Using dsSections As DataTable = SQLSelectDT(sqlRowBlock.ToString, Me.Name, "GetSections")
-            If dsSections IsNot Nothing AndAlso _
-                dsSections.Rows.Count > 0 Then
-                For Each r As DataRow In dsSections.Rows
+        Using dtRows As DataTable = SQLSelectDT(sqlRowBlock.ToString, Me.Name, "GetSections")
+            If dtRows IsNot Nothing AndAlso _
+                dtRows.Rows.Count > 0 Then
+                For Each r As DataRow In dtRows.Rows
                     dataRowBlock.Header = r.Item("Description").ToString
                     dataRowBlock.ReadyHours = Convert.ToDecimal(Val(r.Item("ReadyHours").ToString))
                     dataRowBlock.Input = Convert.ToDecimal(Val(r.Item("LaborHoursIn").ToString))
@@ -267,7 +267,7 @@ Public Class frmDisplayDash
     End Sub
 
     Private Sub CheckData()
-        Dim sqlBooked As New System.Text.StringBuilder
+        Dim sqlSections As New System.Text.StringBuilder
 
         ' Clearing fires ControlRemoved, which runs ResizeDashPanel for each removed tile. Clear
         ' does not dispose what it removes, so the old tiles and rows are disposed after it.
@@ -279,9 +279,9 @@ Public Class frmDisplayDash
             c.Dispose()
         Next
 
-        sqlBooked.Append("Select * from dsbSections Order By BlockOrRow Desc, SectionOrder Asc")
+        sqlSections.Append("Select * from dsbSections Order By BlockOrRow Desc, SectionOrder Asc")
 
-        Using dtSections As DataTable = SQLSelectDT(sqlBooked.ToString, Me.Name, "GetSections")
+        Using dtSections As DataTable = SQLSelectDT(sqlSections.ToString, Me.Name, "GetSections")
             If dtSections IsNot Nothing AndAlso _
                 dtSections.Rows.Count > 0 Then
 
